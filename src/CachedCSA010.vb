@@ -1,0 +1,65 @@
+''' <summary>
+''' The toolbox icon is read from the assembly that defines ExportOptions, not from this project.
+''' </summary>
+<Global.System.Drawing.ToolboxBitmapAttribute(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedCSA010
+    Inherits System.ComponentModel.Component
+    Implements CrystalDecisions.ReportSource.ICachedReport
+
+    ''' <summary>
+    ''' This is always True, and the setter discards any value.
+    ''' </summary>
+    Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' This is fixed at False, and assignments have no effect.
+    ''' </summary>
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The library default timeout is always used, and assignments are ignored.
+    ''' </summary>
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal value As TimeSpan)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Each call builds a new report, and copying Site puts it in the same container as this
+    ''' component.
+    ''' </summary>
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rpt As CSA010 = New CSA010
+        rpt.Site = Me.Site
+        Return rpt
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        ' Any key built here must include dateFrom and dateTo, or output for one date range would
+        ' be served for another.
+        Dim key As String = Nothing
+
+        'If you want to customize your caching scheme, you must implement that here.
+        'This code must return unique key for the report and its parameters. 
+        'If there is no unique key, this report instance will not be cached. 
+        'Returning nothing is safe, and simply indicate that the report should execute every time.
+
+        Return key
+    End Function
+End Class
