@@ -269,6 +269,7 @@ Partial Public Class MainForm
 
     End Sub
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        Me.Close()
     End Sub
     Private Sub MenuItemList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 

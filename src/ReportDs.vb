@@ -15,10 +15,14 @@ Public Class ReportDs
 End Class
 
 ''' <summary>
-''' A table with the named columns; Count is its number of rows.
+''' A table with the named columns; Count is its number of rows. Grids bind to it through a
+''' RowsFirstView.
 ''' </summary>
 Public Class ReportTable
     Inherits DataTable
+    Implements System.ComponentModel.IListSource
+
+    Private View As RowsFirstView
 
     Public Sub New(ByVal Name As String, ByVal ParamArray Columns() As String)
         MyBase.New(Name)
@@ -32,6 +36,37 @@ Public Class ReportTable
             Return Rows.Count
         End Get
     End Property
+
+    Private Function GetList() As IList Implements System.ComponentModel.IListSource.GetList
+        If View Is Nothing Then View = New RowsFirstView(Me)
+        Return View
+    End Function
+
+    Private ReadOnly Property ContainsListCollection() As Boolean Implements System.ComponentModel.IListSource.ContainsListCollection
+        Get
+            Return False
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Mono's DataGrid moves to the first row of a list before it has made room for that row, and
+    ''' a grid without an edit row, such as MenuGrid, then takes no current cell any more. Telling
+    ''' the grid first that the whole list changed makes the room.
+    ''' </summary>
+    Private Class RowsFirstView
+        Inherits DataView
+
+        Public Sub New(ByVal Table As DataTable)
+            MyBase.New(Table)
+        End Sub
+
+        Protected Overrides Sub OnListChanged(ByVal e As System.ComponentModel.ListChangedEventArgs)
+            If Count > 0 AndAlso (e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded OrElse e.ListChangedType = System.ComponentModel.ListChangedType.Reset) Then
+                MyBase.OnListChanged(New System.ComponentModel.ListChangedEventArgs(System.ComponentModel.ListChangedType.ItemDeleted, Count))
+            End If
+            MyBase.OnListChanged(e)
+        End Sub
+    End Class
 End Class
 
 ''' <summary>

@@ -396,6 +396,25 @@ Namespace Global.System.Data.OleDb
                 MyBase.SelectCommand = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Reads all the rows first and closes a connection it opened before they load into the
+        ''' DataSet, so that a handler that runs as they load (MenuGrid's CurrentCellChanged under
+        ''' Mono) may use the same connection.
+        ''' </summary>
+        Public Overrides Function Fill(ByVal dataSet As DataSet) As Integer
+            Dim Rows As New DataTable
+            Dim WasClosed As Boolean = SelectCommand.Connection.State = ConnectionState.Closed
+            If WasClosed Then SelectCommand.Connection.Open()
+            Try
+                Using Reader As DbDataReader = SelectCommand.ExecuteReader()
+                    Rows.Load(Reader)
+                End Using
+            Finally
+                If WasClosed Then SelectCommand.Connection.Close()
+            End Try
+            Return Fill(dataSet, "Table", Rows.CreateDataReader(), 0, 0)
+        End Function
     End Class
 
 End Namespace
