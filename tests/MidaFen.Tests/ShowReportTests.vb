@@ -1,11 +1,4 @@
 Public Class ShowReportTests
-    Private Shared Function Db(ByVal Sql As String) As Object
-        Using Connection As New Npgsql.NpgsqlConnection("Host=localhost;Database=AlviRex;Username=sa")
-            Connection.Open()
-            Return New Npgsql.NpgsqlCommand(Sql, Connection).ExecuteScalar()
-        End Using
-    End Function
-
     Private Shared Function Showing(ByVal Group As Integer, ByVal ReportID As String) As MainForm
         Dim Main As MainForm = LoggedIn()
         Main.MenuItemGroup.SelectedIndex = Group

@@ -72,4 +72,14 @@ Public Module UI
         Main.frmLogin.OKBtn.PerformClick()
         Return Main
     End Function
+
+    ''' <summary>
+    ''' The first value that the query gives in the stand-in database.
+    ''' </summary>
+    Public Function Db(ByVal Sql As String) As Object
+        Using Connection As New Npgsql.NpgsqlConnection("Host=localhost;Database=AlviRex;Username=sa")
+            Connection.Open()
+            Return New Npgsql.NpgsqlCommand(Sql, Connection).ExecuteScalar()
+        End Using
+    End Function
 End Module
