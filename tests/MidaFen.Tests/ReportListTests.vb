@@ -3,7 +3,7 @@ Public Class ReportListTests
         Return Table.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Report_id")).Trim).ToArray
     End Function
 
-    Private Shared Sub Choose(ByVal Main As MainForm, ByVal ReportID As String)
+    Friend Shared Sub Choose(ByVal Main As MainForm, ByVal ReportID As String)
         Main.MenuGrid.CurrentRowIndex = Array.IndexOf(Ids(Main.ReportDs1.CS_Report), ReportID)
     End Sub
 

@@ -2,7 +2,7 @@ Public Class ShowReportTests
     Private Shared Function Showing(ByVal Group As Integer, ByVal ReportID As String) As MainForm
         Dim Main As MainForm = LoggedIn()
         Main.MenuItemGroup.SelectedIndex = Group
-        Main.MenuGrid.CurrentRowIndex = Main.ReportDs1.CS_Report.Rows.Cast(Of DataRow).ToList.FindIndex(Function(r) CStr(r("Report_id")).Trim = ReportID)
+        ReportListTests.Choose(Main, ReportID)
         Return Main
     End Function
 
