@@ -336,14 +336,16 @@ Namespace Global.System.Data.OleDb
         ''' </summary>
         Private Function ToNpgsql() As NpgsqlCommand
             Dim Command As New NpgsqlCommand(Translate(), Connection.Server) With {.CommandTimeout = CommandTimeout}
-            For Each Param As OleDbParameter In Params
-                If Param.Direction = ParameterDirection.Input OrElse Param.Direction = ParameterDirection.InputOutput Then
-                    Dim Value As New NpgsqlParameter With {.Value = If(Param.Value, DBNull.Value)}
-                    If TypeOf Param.Value Is String Then Value.NpgsqlDbType = NpgsqlTypes.NpgsqlDbType.Unknown
-                    Command.Parameters.Add(Value)
-                End If
+            For Each Param As OleDbParameter In Inputs()
+                Dim Value As New NpgsqlParameter With {.Value = If(Param.Value, DBNull.Value)}
+                If TypeOf Param.Value Is String Then Value.NpgsqlDbType = NpgsqlTypes.NpgsqlDbType.Unknown
+                Command.Parameters.Add(Value)
             Next
             Return Command
+        End Function
+
+        Private Function Inputs() As List(Of OleDbParameter)
+            Return Params.Cast(Of OleDbParameter).Where(Function(p) p.Direction = ParameterDirection.Input OrElse p.Direction = ParameterDirection.InputOutput).ToList
         End Function
 
         ''' <summary>
@@ -354,11 +356,7 @@ Namespace Global.System.Data.OleDb
         Private Function Translate() As String
             Dim Sql As String = CommandText.Trim
             If CommandType = CommandType.StoredProcedure Then
-                Dim Markers As New List(Of String)
-                For Each Param As OleDbParameter In Params
-                    If Param.Direction = ParameterDirection.Input OrElse Param.Direction = ParameterDirection.InputOutput Then Markers.Add("?")
-                Next
-                Sql = "SELECT * FROM " & Sql.Trim("["c, "]"c) & "(" & String.Join(",", Markers) & ")"
+                Sql = "SELECT * FROM " & Sql.Trim("["c, "]"c) & "(" & String.Join(",", Inputs().Select(Function(p) "?")) & ")"
             Else
                 Dim Exec As Match = Regex.Match(Sql, "^EXEC(UTE)?\s+\[?(\w+)\]?\s*(.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
                 If Exec.Success Then Sql = "SELECT * FROM " & Exec.Groups(2).Value & "(" & Exec.Groups(3).Value & ")"
