@@ -70,7 +70,7 @@ Public Class ReportTable
 End Class
 
 ''' <summary>
-''' The machine list, CS_MACHINE_CODE.
+''' The machine list, CS_MACHINE_CODE, keyed on MC_CODE so that a new Fill refreshes its rows.
 ''' </summary>
 Public Class MCDS
     Inherits DataSet
@@ -79,6 +79,7 @@ Public Class MCDS
 
     Public Sub New()
         Tables.Add(CS_MACHINE_CODE)
+        CS_MACHINE_CODE.PrimaryKey = New DataColumn() {CS_MACHINE_CODE.Columns("MC_CODE")}
     End Sub
 End Class
 

@@ -16,6 +16,8 @@ Public Class MachineTests
                    Assert.Equal("", Db("SELECT COALESCE(string_agg(Machine, ',' ORDER BY Machine), '') FROM CS_TMP_MACHINE"))
                    Main.Button5.PerformClick()
                    Assert.False(Main.MCPanel.Visible)
+                   Main.McBtn.PerformClick()
+                   Assert.Equal(4, Main.Mcds1.CS_MACHINE_CODE.Rows.Count)
                    Main.Dispose()
                End Sub)
     End Sub
