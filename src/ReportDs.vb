@@ -11,6 +11,9 @@ Public Class ReportDs
     Public Sub New()
         Tables.Add(CS_Report)
         Tables.Add(CS_Report_Param)
+        ' The report list takes no new rows: Mono's DataGrid would otherwise edit a row that an
+        ' empty read-only MenuGrid never made, as it takes the focus.
+        CType(CType(CS_Report, System.ComponentModel.IListSource).GetList(), DataView).AllowNew = False
     End Sub
 End Class
 

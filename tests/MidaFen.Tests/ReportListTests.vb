@@ -15,6 +15,7 @@ Public Class ReportListTests
     Public Sub GroupListsItsReportsAndEmptyGroupStaysEmpty()
         UI.Run(Sub()
                    Dim Main As MainForm = LoggedIn()
+                   Main.MenuGrid.Focus()
                    Main.MenuItemGroup.SelectedIndex = 4
                    Assert.Equal({"PHV01", "PHV02", "PHV03", "PHV04"}, Ids(Main.ReportDs1.CS_Report).OrderBy(Function(s) s).ToArray)
                    Assert.Equal("[PHV01] รายงานสต็อกตรวจนับจริง PHV01", Main.ParamGrid.CaptionText)
