@@ -325,6 +325,8 @@ Partial Public Class MainForm
                 ParamGrid.Item(I - 1, 1) = Acdate1.CS_ACDATE.Rows(0).Item("EDATE")
             End If
         Next
+        ' Mono's DataGrid does not redraw a cell written through Item, so the period shows at once.
+        ParamGrid.Refresh()
     End Sub
     Private Sub DisplayParam()
         Dim RowIndex As Integer
