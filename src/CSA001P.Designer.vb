@@ -307,7 +307,7 @@ Partial Class CSA001P
         Me.OleDbConnection1.ConnectionString = "User ID=sa;Data Source=dbserver.example;Tag with column collation when possible=False;Ini" & _
         "tial Catalog=AlviRex;Use Procedure for Prepare=1;Auto Translate=True;Persist Sec" & _
         "urity Info=False;Provider=""SQLOLEDB.1"";Workstation ID=ws01.example;Use Encryption f" & _
-        "or Data=False;Packet Size=4096;Connec TimeOut=180"
+        "or Data=False;Packet Size=4096;Connect Timeout=180"
         '
         'Da2
         '

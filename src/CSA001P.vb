@@ -15,8 +15,8 @@ Public Class CSA001P
 
         Dim CSDBSERVER As String = "CSDBSERVER"
         Dim DB As String = "AlviRex"
-        Dim User As String = "sa"
-        Dim pass As String = ""
+        Dim User As String
+        Dim pass As String
 
         Configuration.ConfigLoader(SvrIni)
         CSDBSERVER = Configuration.CFDataSource
@@ -50,11 +50,11 @@ Public Class CSA001P
         AccountToDate = ToYYTbx.Text + "-" + ToMMTbx.Text + "-" + ToDDTbx.Text
 
         Try
-            ' Both CDate calls only check that the strings parse; D is discarded and the
+            ' Both month-first parses only check that the strings parse; D is discarded and the
             ' strings are what get sent. Entering 05/01/2024 as day/month/year gives FroDate
             ' "01/05/2024" for the procedure and AccountFromDate "2024-01-05" for CS_ACDATE.
-            D = CDate(FroDate)
-            D = CDate(ToDate)
+            D = Date.Parse(FroDate, Globalization.CultureInfo.InvariantCulture)
+            D = Date.Parse(ToDate, Globalization.CultureInfo.InvariantCulture)
 
         Catch ex As Exception
             MessageBox.Show("กรุณาใส่วันที่ให้ถูกรูปแบบ")
@@ -70,25 +70,27 @@ Public Class CSA001P
 
         Else
             OleDbConnection1.Open()
-            OleDbSelectCommand1.Parameters("@p_BDate").Value = FroDate
-            OleDbSelectCommand1.Parameters("@p_EDate").Value = ToDate
-            OleDbSelectCommand1.ExecuteNonQuery()
+            Try
+                OleDbSelectCommand1.Parameters("@p_BDate").Value = FroDate
+                OleDbSelectCommand1.Parameters("@p_EDate").Value = ToDate
+                OleDbSelectCommand1.ExecuteNonQuery()
 
-            ' @totalRow is an output parameter, so it holds the procedure's count only after
-            ' ExecuteNonQuery has run.
-            FGLbl.Text = "ประมวลผลข้อมูล FG เสร็จแล้ว ข้อมูลทั้งหมด " + OleDbSelectCommand1.Parameters("@totalRow").Value + " แถว"
+                ' @totalRow is an output parameter, so it holds the procedure's count only after
+                ' ExecuteNonQuery has run.
+                FGLbl.Text = "ประมวลผลข้อมูล FG เสร็จแล้ว ข้อมูลทั้งหมด " & OleDbSelectCommand1.Parameters("@totalRow").Value & " แถว"
 
-            ' The date-range row for F/G runs is PROCESS_TYPE '1'. Da4's select text is
-            ' overwritten here, so after the first run Da4 no longer reads CS_ACDATE.
-            Da4.SelectCommand.CommandText = "UPDATE CS_ACDATE SET BDATE = ?, EDATE = ?" & " WHERE PROCESS_TYPE = '1'"
-            Da4.SelectCommand.Parameters.Clear()
-            ' OleDb binds "?" markers by position, so BDATE must be added before EDATE; the
-            ' names are ignored.
-            Da4.SelectCommand.Parameters.AddWithValue("@BDATE", AccountFromDate)
-            Da4.SelectCommand.Parameters.AddWithValue("@EDATE", AccountToDate)
-            Da4.SelectCommand.ExecuteNonQuery()
-
-            OleDbConnection1.Close()
+                ' The date-range row for F/G runs is PROCESS_TYPE '1'. Da4's select text is
+                ' overwritten here, so after the first run Da4 no longer reads CS_ACDATE.
+                Da4.SelectCommand.CommandText = "UPDATE CS_ACDATE SET BDATE = ?, EDATE = ?" & " WHERE PROCESS_TYPE = '1'"
+                Da4.SelectCommand.Parameters.Clear()
+                ' OleDb binds "?" markers by position, so BDATE must be added before EDATE; the
+                ' names are ignored.
+                Da4.SelectCommand.Parameters.AddWithValue("@BDATE", AccountFromDate)
+                Da4.SelectCommand.Parameters.AddWithValue("@EDATE", AccountToDate)
+                Da4.SelectCommand.ExecuteNonQuery()
+            Finally
+                OleDbConnection1.Close()
+            End Try
         End If
 
     End Sub
@@ -97,7 +99,7 @@ Public Class CSA001P
     ''' Each date box checks its range once it holds two digits (four for the year) and then
     ''' moves focus on: day, month, year, from the start date to the end date, then the F/G
     ''' button. Shorter entries are neither checked nor advanced. The 1 to 31 day check ignores
-    ''' month length; the CDate call in the click handlers rejects dates like 31/02.
+    ''' month length; the month-first parse in the click handlers rejects dates like 31/02.
     ''' </summary>
     Private Sub FromDDTbx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FromDDTbx.TextChanged
         Dim A As Integer
@@ -221,8 +223,8 @@ Public Class CSA001P
         AccountToDate = ToYYTbx.Text + "-" + ToMMTbx.Text + "-" + ToDDTbx.Text
 
         Try
-            D = CDate(FroDate)
-            D = CDate(ToDate)
+            D = Date.Parse(FroDate, Globalization.CultureInfo.InvariantCulture)
+            D = Date.Parse(ToDate, Globalization.CultureInfo.InvariantCulture)
 
         Catch ex As Exception
             MessageBox.Show("กรุณาใส่วันที่ให้ถูกรูปแบบ")
@@ -235,20 +237,22 @@ Public Class CSA001P
 
         Else
             OleDbConnection1.Open()
-            OleDbSelectCommand2.Parameters("@p_BDate").Value = FroDate
-            OleDbSelectCommand2.Parameters("@p_EDate").Value = ToDate
-            OleDbSelectCommand2.ExecuteNonQuery()
+            Try
+                OleDbSelectCommand2.Parameters("@p_BDate").Value = FroDate
+                OleDbSelectCommand2.Parameters("@p_EDate").Value = ToDate
+                OleDbSelectCommand2.ExecuteNonQuery()
 
-            ' Same steps as the F/G run, but for UP_CSA002 and the R/M row, PROCESS_TYPE '2'.
-            RMLbl.Text = "ประมวลผลข้อมูล R/M เสร็จแล้ว ข้อมูลทั้งหมด " + OleDbSelectCommand2.Parameters("@totalRow").Value + " แถว"
+                ' Same steps as the F/G run, but for UP_CSA002 and the R/M row, PROCESS_TYPE '2'.
+                RMLbl.Text = "ประมวลผลข้อมูล R/M เสร็จแล้ว ข้อมูลทั้งหมด " & OleDbSelectCommand2.Parameters("@totalRow").Value & " แถว"
 
-            Da4.SelectCommand.CommandText = "UPDATE CS_ACDATE SET BDATE = ?, EDATE = ?" & " WHERE PROCESS_TYPE = '2'"
-            Da4.SelectCommand.Parameters.Clear()
-            Da4.SelectCommand.Parameters.AddWithValue("@BDATE", AccountFromDate)
-            Da4.SelectCommand.Parameters.AddWithValue("@EDATE", AccountToDate)
-            Da4.SelectCommand.ExecuteNonQuery()
-
-            OleDbConnection1.Close()
+                Da4.SelectCommand.CommandText = "UPDATE CS_ACDATE SET BDATE = ?, EDATE = ?" & " WHERE PROCESS_TYPE = '2'"
+                Da4.SelectCommand.Parameters.Clear()
+                Da4.SelectCommand.Parameters.AddWithValue("@BDATE", AccountFromDate)
+                Da4.SelectCommand.Parameters.AddWithValue("@EDATE", AccountToDate)
+                Da4.SelectCommand.ExecuteNonQuery()
+            Finally
+                OleDbConnection1.Close()
+            End Try
 
         End If
 
@@ -269,8 +273,8 @@ Public Class CSA001P
             Try
                 ' B keeps the last parse, the end date. Because the month and year texts must
                 ' match below, its Year and Month pick the CS_YEARMONTH_LOCK row.
-                B = CDate(FroDate)
-                B = CDate(ToDate)
+                B = Date.Parse(FroDate, Globalization.CultureInfo.InvariantCulture)
+                B = Date.Parse(ToDate, Globalization.CultureInfo.InvariantCulture)
 
             Catch ex As Exception
                 MessageBox.Show("กรุณาใส่วันที่ให้ถูกรูปแบบ")
@@ -288,13 +292,16 @@ Public Class CSA001P
                 End If
                 OleDbConnection1.Open()
 
-                ' Command 3 is reused for the lock update, replacing its COUNT(*) text, so Da3
-                ' runs this update from then on. Both LOCK_FLAG and ACCOUNT_LOCK_FLAG are set
-                ' to '*' for that year and month.
-                OleDbSelectCommand3.CommandText = "UPDATE CS_YEARMONTH_LOCK SET LOCK_FLAG='*', ACCOUNT_LOCK_FLAG='*' " & _
-                " WHERE LOCK_YEAR = " & B.Year.ToString & " AND LOCK_MONTH = " & B.Month.ToString
-                OleDbSelectCommand3.ExecuteNonQuery()
-                OleDbConnection1.Close()
+                Try
+                    ' Command 3 is reused for the lock update, replacing its COUNT(*) text, so Da3
+                    ' runs this update from then on. Both LOCK_FLAG and ACCOUNT_LOCK_FLAG are set
+                    ' to '*' for that year and month.
+                    OleDbSelectCommand3.CommandText = "UPDATE CS_YEARMONTH_LOCK SET LOCK_FLAG='*', ACCOUNT_LOCK_FLAG='*' " & _
+                    " WHERE LOCK_YEAR = " & B.Year.ToString & " AND LOCK_MONTH = " & B.Month.ToString
+                    OleDbSelectCommand3.ExecuteNonQuery()
+                Finally
+                    OleDbConnection1.Close()
+                End Try
 
                 MessageBox.Show("Lock ข้อมูลเรียบร้อยแล้ว")
 

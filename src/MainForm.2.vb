@@ -35,8 +35,11 @@ Partial Public Class MainForm
             A16Da.SelectCommand.Parameters("@p_BDate").Value = BDate
             A16Da.SelectCommand.Parameters("@p_EDate").Value = EDate
             OleConn.Open()
-            A16Da.SelectCommand.ExecuteNonQuery()
-            OleConn.Close()
+            Try
+                A16Da.SelectCommand.ExecuteNonQuery()
+            Finally
+                OleConn.Close()
+            End Try
         End If
 
         ' Each report class carries the name of its report id.

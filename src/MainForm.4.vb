@@ -36,9 +36,9 @@ Partial Public Class MainForm
                 builder = New StringBuilder
 
                 For Each col As DataColumn In table.Columns
-                    ' Every value is wrapped in double quotes, so a separator inside a value stays
-                    ' within its field.
-                    builder.Append(sep).Append("""" & row(col.ColumnName) & """")
+                    ' Every value is wrapped in double quotes, with its own quotes doubled, so a
+                    ' separator or quote inside a value stays within its field.
+                    builder.Append(sep).Append("""" & Replace(row(col.ColumnName) & "", """", """""") & """")
                     sep = sepChar
                 Next
                 writer.WriteLine(builder.ToString())
@@ -343,15 +343,18 @@ Partial Public Class MainForm
         ParamGrid.Refresh()
         OleConn.Open()
 
-        ' Report_id is trimmed before binding so padding from the column does not stop the match.
-        Da2.SelectCommand.CommandText = "SELECT * FROM CS_Report_Param WHERE Report_id = ?" & _
-                                        " ORDER BY PARAM_NO "
-        ' The same command object is reused on every call, so old parameters must be removed
-        ' before adding the new one.
-        Da2.SelectCommand.Parameters.Clear()
-        Da2.SelectCommand.Parameters.AddWithValue("Report_id", ReportID.Trim)
-        Da2.SelectCommand.ExecuteNonQuery()
-        OleConn.Close()
+        Try
+            ' Report_id is trimmed before binding so padding from the column does not stop the match.
+            Da2.SelectCommand.CommandText = "SELECT * FROM CS_Report_Param WHERE Report_id = ?" & _
+                                            " ORDER BY PARAM_NO "
+            ' The same command object is reused on every call, so old parameters must be removed
+            ' before adding the new one.
+            Da2.SelectCommand.Parameters.Clear()
+            Da2.SelectCommand.Parameters.AddWithValue("Report_id", ReportID.Trim)
+            Da2.SelectCommand.ExecuteNonQuery()
+        Finally
+            OleConn.Close()
+        End Try
         ' Fill opens the closed connection on its own and runs the query again.
         Da2.Fill(ReportDs1)
 
@@ -377,26 +380,32 @@ Partial Public Class MainForm
     Private Sub ProcessCMP(ByVal ReportID As String, ByVal BDate As String, ByVal EDate As String)
         If ReportID = "CMP001" Then
             OleConn.Open()
-            ' OLE DB placeholders are positional, so BDate and EDate must be added in this order
-            ' to fill the two question marks; the names given to AddWithValue are not matched.
-            Da5.SelectCommand.CommandText = "EXEC UP_CMP001 'Y',?,?,'0'"
-            Da5.SelectCommand.Parameters.Clear()
-            Da5.SelectCommand.Parameters.AddWithValue("BDate", BDate)
-            Da5.SelectCommand.Parameters.AddWithValue("EDate", EDate)
-            Da5.SelectCommand.ExecuteNonQuery()
-            ' Cleared after the call because Da5's command is reused by AutoFillDate, which sets
-            ' new text without clearing parameters and has no placeholders for leftover values.
-            Da5.SelectCommand.Parameters.Clear()
-            OleConn.Close()
+            Try
+                ' OLE DB placeholders are positional, so BDate and EDate must be added in this order
+                ' to fill the two question marks; the names given to AddWithValue are not matched.
+                Da5.SelectCommand.CommandText = "EXEC UP_CMP001 'Y',?,?,'0'"
+                Da5.SelectCommand.Parameters.Clear()
+                Da5.SelectCommand.Parameters.AddWithValue("BDate", BDate)
+                Da5.SelectCommand.Parameters.AddWithValue("EDate", EDate)
+                Da5.SelectCommand.ExecuteNonQuery()
+                ' Cleared after the call because Da5's command is reused by AutoFillDate, which sets
+                ' new text without clearing parameters and has no placeholders for leftover values.
+                Da5.SelectCommand.Parameters.Clear()
+            Finally
+                OleConn.Close()
+            End Try
         ElseIf ReportID = "CMP002" Then
             OleConn.Open()
-            Da5.SelectCommand.CommandText = "EXEC UP_CMP002 'Y',?,?"
-            Da5.SelectCommand.Parameters.Clear()
-            Da5.SelectCommand.Parameters.AddWithValue("BDate", BDate)
-            Da5.SelectCommand.Parameters.AddWithValue("EDate", EDate)
-            Da5.SelectCommand.ExecuteNonQuery()
-            Da5.SelectCommand.Parameters.Clear()
-            OleConn.Close()
+            Try
+                Da5.SelectCommand.CommandText = "EXEC UP_CMP002 'Y',?,?"
+                Da5.SelectCommand.Parameters.Clear()
+                Da5.SelectCommand.Parameters.AddWithValue("BDate", BDate)
+                Da5.SelectCommand.Parameters.AddWithValue("EDate", EDate)
+                Da5.SelectCommand.ExecuteNonQuery()
+                Da5.SelectCommand.Parameters.Clear()
+            Finally
+                OleConn.Close()
+            End Try
         End If
     End Sub
 End Class

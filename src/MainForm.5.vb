@@ -78,26 +78,29 @@ Partial Public Class MainForm
 
         Count = Mcds1.CS_MACHINE_CODE.Rows.Count
         OleConn.Open()
-        Da4.SelectCommand.CommandText = "DELETE FROM CS_TMP_MACHINE"
-        Da4.SelectCommand.ExecuteNonQuery()
+        Try
+            Da4.SelectCommand.CommandText = "DELETE FROM CS_TMP_MACHINE"
+            Da4.SelectCommand.ExecuteNonQuery()
 
-        ' Loops over the dataset's row count, so the grid is taken to show CS_MACHINE_CODE rows in
-        ' that order.
-        For Y = 0 To Count - 1
-            ' A row counts as ticked when column 1 is not DBNull, so a blank tick cell skips the
-            ' row.
-            If IsDBNull(MCGrid.Item(Y, 1)) = True Then
-            Else
-                Cd = CStr(MCGrid.Item(Y, 0))
+            ' Loops over the dataset's row count, so the grid is taken to show CS_MACHINE_CODE rows in
+            ' that order.
+            For Y = 0 To Count - 1
+                ' A row counts as ticked when column 1 is not DBNull, so a blank tick cell skips the
+                ' row.
+                If IsDBNull(MCGrid.Item(Y, 1)) = True Then
+                Else
+                    Cd = CStr(MCGrid.Item(Y, 0))
 
-                Dim InsCmd As New OleDbCommand("INSERT INTO CS_TMP_MACHINE VALUES(?)", Da4.SelectCommand.Connection)
-                ' The code is trimmed, so values that differ only in padding are inserted the same
-                ' way.
-                InsCmd.Parameters.AddWithValue("?", Cd.Trim)
-                InsCmd.ExecuteNonQuery()
-            End If
-        Next
-        OleConn.Close()
+                    Dim InsCmd As New OleDbCommand("INSERT INTO CS_TMP_MACHINE VALUES(?)", Da4.SelectCommand.Connection)
+                    ' The code is trimmed, so values that differ only in padding are inserted the same
+                    ' way.
+                    InsCmd.Parameters.AddWithValue("?", Cd.Trim)
+                    InsCmd.ExecuteNonQuery()
+                End If
+            Next
+        Finally
+            OleConn.Close()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

@@ -125,8 +125,8 @@ Partial Public Class MainForm
     Private DatabaseSource As String = "CSDBSERVER"
     Private Database As String = "AlviRex"
     Private Database2 As String = "CS_ACCOUNT_BRIVAVIO"
-    Private DBUser As String = "sa"
-    Private DBPass As String = ""
+    Private DBUser As String
+    Private DBPass As String
     ''' <summary>
     ''' The leading ".\" makes this path relative to the process's current working directory, not
     ''' the folder holding the executable. A shortcut with a different "Start in" folder therefore

@@ -13,6 +13,19 @@ Public Class ProcessTests
         Return Window
     End Function
 
+    ''' <summary>
+    ''' Does the steps under a day-first culture, as a Thai or British machine has.
+    ''' </summary>
+    Private Shared Sub DayFirst(ByVal Stepping As Action)
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Stepping()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
+    End Sub
+
     Private Shared Function Period(ByVal ProcessType As String) As Object
         Return Db("SELECT to_char(BDATE, 'DD/MM/YYYY') || '-' || to_char(EDATE, 'DD/MM/YYYY') FROM CS_ACDATE WHERE PROCESS_TYPE = '" & ProcessType & "'")
     End Function
@@ -22,12 +35,19 @@ Public Class ProcessTests
         UI.Run(Sub()
                    Db("UPDATE CS_ACDATE SET BDATE = '2000-01-01', EDATE = '2000-01-31'")
                    Dim Main As MainForm = LoggedIn()
-                   Dim Window As CSA001P = Opened(Main, "01/05/2024", "31/05/2024")
+                   Dim Window As CSA001P = Opened(Main, "01/05/24", "31/05/24")
+                   ' A two-digit year passes the date check but not the server; the next run works.
+                   Assert.ThrowsAny(Of Exception)(Sub() Window.CSA001Btn.PerformClick())
+                   Window.FromYYTbx.Text = "2024"
+                   Window.ToYYTbx.Text = "2024"
                    Window.CSA001Btn.PerformClick()
                    Assert.Equal("ประมวลผลข้อมูล FG เสร็จแล้ว ข้อมูลทั้งหมด 3 แถว", Window.FGLbl.Text)
                    Assert.Equal("01/05/2024-31/05/2024", Period("1"))
                    Window.Close()
-                   Window = Opened(Main, "01/04/2024", "30/04/2024")
+                   Window = Opened(Main, "01/04/24", "30/04/24")
+                   Assert.ThrowsAny(Of Exception)(Sub() Window.CSA002Btn.PerformClick())
+                   Window.FromYYTbx.Text = "2024"
+                   Window.ToYYTbx.Text = "2024"
                    Window.CSA002Btn.PerformClick()
                    Assert.Equal("ประมวลผลข้อมูล R/M เสร็จแล้ว ข้อมูลทั้งหมด 1 แถว", Window.RMLbl.Text)
                    Assert.Equal("01/04/2024-30/04/2024", Period("2"))
@@ -40,7 +60,7 @@ Public Class ProcessTests
 
     <Fact>
     Public Sub LockSetsBothFlagsOfTheMonthAfterConfirmation()
-        UI.Run(Sub()
+        UI.Run(Sub() DayFirst(Sub()
                    Db("UPDATE CS_YEARMONTH_LOCK SET LOCK_FLAG = NULL, ACCOUNT_LOCK_FLAG = NULL")
                    Dim Main As MainForm = LoggedIn()
                    Dim Window As CSA001P = Opened(Main, "01/05/2024", "31/05/2024")
@@ -52,7 +72,7 @@ Public Class ProcessTests
                    Assert.Equal("2024/5", Db("SELECT string_agg(LOCK_YEAR || '/' || LOCK_MONTH, ',') FROM CS_YEARMONTH_LOCK WHERE LOCK_FLAG = '*' AND ACCOUNT_LOCK_FLAG = '*'"))
                    Window.Close()
                    Main.Dispose()
-               End Sub)
+               End Sub))
     End Sub
 
     <Fact>

@@ -89,11 +89,13 @@ Public Class ReportListTests
         UI.Run(Sub()
                    Dim Main As MainForm = LoggedIn()
                    Main.MenuItemGroup.SelectedIndex = 1
+                   Main.ReportDs1.CS_Report.Rows(1)("Report_note") = "12"" roll"
                    Dim Path As String = IO.Path.GetTempFileName()
                    Main.DataTable2CSV(Main.ReportDs1.CS_Report, Path, ";")
                    Dim Lines As String() = IO.File.ReadAllLines(Path)
                    Assert.Equal("Report_id;Report_desc;Report_note;Report_type;report_desc_eng", Lines(0))
                    Assert.Contains("""CSR32"";""รายงานสต็อกคลังสินค้า CSR32"";"""";""STORE"";""Warehouse stock report CSR32""", Lines)
+                   Assert.Contains(";""12"""" roll"";", Lines(2))
                    Assert.Equal(3, Lines.Length)
                    IO.File.Delete(Path)
                    Main.Dispose()

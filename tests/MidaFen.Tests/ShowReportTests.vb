@@ -22,6 +22,9 @@ Public Class ShowReportTests
         UI.Run(Sub()
                    Db("DELETE FROM CS_REPORT_WORK")
                    Dim Main As MainForm = Showing(2, "CMP001")
+                   ' A date the procedure cannot read fails there; the next show still runs.
+                   Main.ParamGrid.Item(0, 1) = "10/13/2024"
+                   Assert.ThrowsAny(Of Exception)(Sub() Main.Button1.PerformClick())
                    Main.ParamGrid.Item(0, 1) = "10/05/2024"
                    Main.Button1.PerformClick()
                    Assert.Equal(2L, Db("SELECT COUNT(*) FROM CS_REPORT_WORK WHERE REPORT_ID = 'CMP001'"))
