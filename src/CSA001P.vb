@@ -13,16 +13,7 @@ Public Class CSA001P
         Dim SvrIni As String
         SvrIni = ".\CFG.INI"
 
-        Dim CSDBSERVER As String = "CSDBSERVER"
-        Dim DB As String = "AlviRex"
-        Dim User As String
-        Dim pass As String
-
         Configuration.ConfigLoader(SvrIni)
-        CSDBSERVER = Configuration.CFDataSource
-        DB = Configuration.CFDatabase
-        User = Configuration.CFUser
-        pass = Configuration.CFPasswd
 
         ' Builds the connection string from the values ConfigLoader read from CFG.INI,
         ' replacing the designer string; this must run before any button opens

@@ -8,7 +8,6 @@ Partial Public Class MainForm
     
     Private Sub ShowBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowBtn.Click
         Dim Gs As New System.Drawing.Size
-        Dim Num As Integer
         Dim Gs2 As New System.Drawing.Size
         Dim Gp As New System.Drawing.Point
 
@@ -30,9 +29,8 @@ Partial Public Class MainForm
             ShowState = True
             ShowBtn.Text = "<<<"
         Else
-            Num = 160
             Gs.Height = FileGroup.Size.Height
-            Gs.Width = Num
+            Gs.Width = 160
             FileGroup.Size = Gs
 
             Gs2.Height = MenuGrid.Size.Height

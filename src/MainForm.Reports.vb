@@ -11,8 +11,6 @@ Imports System.Data.SqlClient
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    '-------------------- Variables Declaration --------------------
-
     Sub DataTable2CSV(ByVal table As DataTable, _
     ByVal filename As String, ByVal sepChar As String)
         ' Left as Nothing when the StreamWriter constructor throws, so the Finally block only
