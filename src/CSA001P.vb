@@ -27,14 +27,14 @@ Public Class CSA001P
 
 
     Private Sub CSA001Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CSA001Btn.Click
-        Dim FroDate As String
+        Dim FromDate As String
         Dim ToDate As String
         Dim D As Date
         Dim AccountFromDate As String
         Dim AccountToDate As String
 
 
-        FroDate = FromMMTbx.Text + "/" + FromDDTbx.Text + "/" + FromYYTbx.Text
+        FromDate = FromMMTbx.Text + "/" + FromDDTbx.Text + "/" + FromYYTbx.Text
         ToDate = ToMMTbx.Text + "/" + ToDDTbx.Text + "/" + ToYYTbx.Text
 
         AccountFromDate = FromYYTbx.Text + "-" + FromMMTbx.Text + "-" + FromDDTbx.Text
@@ -42,9 +42,9 @@ Public Class CSA001P
 
         Try
             ' Both month-first parses only check that the strings parse; D is discarded and the
-            ' strings are what get sent. Entering 05/01/2024 as day/month/year gives FroDate
+            ' strings are what get sent. Entering 05/01/2024 as day/month/year gives FromDate
             ' "01/05/2024" for the procedure and AccountFromDate "2024-01-05" for CS_ACDATE.
-            D = Date.Parse(FroDate, Globalization.CultureInfo.InvariantCulture)
+            D = Date.Parse(FromDate, Globalization.CultureInfo.InvariantCulture)
             D = Date.Parse(ToDate, Globalization.CultureInfo.InvariantCulture)
 
         Catch ex As Exception
@@ -62,7 +62,7 @@ Public Class CSA001P
         Else
             OleDbConnection1.Open()
             Try
-                OleDbSelectCommand1.Parameters("@p_BDate").Value = FroDate
+                OleDbSelectCommand1.Parameters("@p_BDate").Value = FromDate
                 OleDbSelectCommand1.Parameters("@p_EDate").Value = ToDate
                 OleDbSelectCommand1.ExecuteNonQuery()
 
@@ -201,20 +201,20 @@ Public Class CSA001P
     End Sub
 
     Private Sub CSA002Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CSA002Btn.Click
-        Dim FroDate As String
+        Dim FromDate As String
         Dim ToDate As String
         Dim D As Date
         Dim AccountFromDate As String
         Dim AccountToDate As String
 
-        FroDate = FromMMTbx.Text + "/" + FromDDTbx.Text + "/" + FromYYTbx.Text
+        FromDate = FromMMTbx.Text + "/" + FromDDTbx.Text + "/" + FromYYTbx.Text
         ToDate = ToMMTbx.Text + "/" + ToDDTbx.Text + "/" + ToYYTbx.Text
 
         AccountFromDate = FromYYTbx.Text + "-" + FromMMTbx.Text + "-" + FromDDTbx.Text
         AccountToDate = ToYYTbx.Text + "-" + ToMMTbx.Text + "-" + ToDDTbx.Text
 
         Try
-            D = Date.Parse(FroDate, Globalization.CultureInfo.InvariantCulture)
+            D = Date.Parse(FromDate, Globalization.CultureInfo.InvariantCulture)
             D = Date.Parse(ToDate, Globalization.CultureInfo.InvariantCulture)
 
         Catch ex As Exception
@@ -229,7 +229,7 @@ Public Class CSA001P
         Else
             OleDbConnection1.Open()
             Try
-                OleDbSelectCommand2.Parameters("@p_BDate").Value = FroDate
+                OleDbSelectCommand2.Parameters("@p_BDate").Value = FromDate
                 OleDbSelectCommand2.Parameters("@p_EDate").Value = ToDate
                 OleDbSelectCommand2.ExecuteNonQuery()
 
@@ -253,18 +253,18 @@ Public Class CSA001P
     ''' Does nothing unless LockCbx is ticked.
     ''' </summary>
     Private Sub LockBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LockBtn.Click
-        Dim FroDate, ToDate As String
+        Dim FromDate, ToDate As String
         Dim B As Date
 
         If LockCbx.Checked = True Then
 
-            FroDate = FromMMTbx.Text + "/" + FromDDTbx.Text + "/" + FromYYTbx.Text
+            FromDate = FromMMTbx.Text + "/" + FromDDTbx.Text + "/" + FromYYTbx.Text
             ToDate = ToMMTbx.Text + "/" + ToDDTbx.Text + "/" + ToYYTbx.Text
 
             Try
                 ' B keeps the last parse, the end date. Because the month and year texts must
                 ' match below, its Year and Month pick the CS_YEARMONTH_LOCK row.
-                B = Date.Parse(FroDate, Globalization.CultureInfo.InvariantCulture)
+                B = Date.Parse(FromDate, Globalization.CultureInfo.InvariantCulture)
                 B = Date.Parse(ToDate, Globalization.CultureInfo.InvariantCulture)
 
             Catch ex As Exception
